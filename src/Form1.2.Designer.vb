@@ -589,7 +589,7 @@ Partial Class Form1
         Me.ca8.Name = "ca8"
         Me.ca8.Size = New System.Drawing.Size(127, 19)
         Me.ca8.TabIndex = 9
-        Me.ca8.Text = "Turn on Clear Type"
+        Me.ca8.Text = "Turn off Clear Type"
         Me.ca8.UseVisualStyleBackColor = True
         '
         'TabPage3
