@@ -1,0 +1,196 @@
+Public Class StartTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub ShowsStoredValues()
+        Store(IE & "IEDevTools", "Disabled", 1)
+        Store(IE & "CommandBar", "CommandBarEnabled", 1)
+        Store(IE & "CommandBar", "TextOption", 0)
+        Store(IE & "CommandBar", "SmallIcons", 1)
+        Store(IE & "Main", "StatusBarWeb", 1)
+        Store(IE & "Toolbar", "Locked", 1)
+        Store(Explorer, "NoBandCustomize", 0)
+        Store(Explorer, "NoToolbarCustomize", 1)
+        Store(IE & "Control Panel", "AdvancedTab", 1)
+        Open()
+        Assert.Equal({True, False, False, True, False, True, True, False},
+                     {"t1", "t2", "t3", "t4", "t5", "t6", "t7", "t8"}.Select(AddressOf Ticked))
+        Assert.Equal("Show", Find(Of Button)("adv").Text)
+        Assert.Equal("Hide", Find(Of Button)("con").Text)
+    End Sub
+
+    <Fact>
+    Public Sub WithNoKeysBoxesComeUpUntickedAndCaptionsReadHide()
+        Open()
+        For Each name In {"t1", "t2", "t3", "t4", "t5", "t6", "t7", "t8", "set1", "set2", "set3", "set5", "set6",
+                          "r1", "r2", "r3", "r7", "r9", "r10", "bm1", "bm8", "rs1", "rs10", "ca2", "ca4", "ca8"}
+            Assert.False(Ticked(name), name)
+        Next
+        For Each name In {"adv", "con", "cont", "gen", "pri", "pro", "sec"}
+            Assert.Equal("Hide", Find(Of Button)(name).Text)
+        Next
+        Assert.Equal("Windows Internet Explorer", Find(Of TextBox)("Title").Text)
+        Assert.Equal("Default", Find(Of TextBox)("DownDir").Text)
+    End Sub
+
+End Class
+
+Public Class ToolbarTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub ApplyWritesEachPolarityAndResetUndoesIt()
+        Open()
+        Tick("t1", "t2")
+        Press("tApply")
+        Expect(1, IE & "IEDevTools", "Disabled")
+        Expect(0, IE & "CommandBar", "CommandBarEnabled")
+        Expect(1, IE & "Main", "StatusBarWeb")
+        Expect(0, Explorer, "NoBandCustomize")
+
+        Press("tReset")
+        Expect(0, IE & "IEDevTools", "Disabled")
+        Expect(1, IE & "CommandBar", "CommandBarEnabled")
+        Assert.False(Ticked("t1"))
+        Assert.False(Ticked("t2"))
+    End Sub
+
+End Class
+
+Public Class ControlPanelTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub TabButtonsToggleTheirValueAndResetHidesAll()
+        Open()
+        Press("adv")
+        Press("gen")
+        Expect(1, IE & "Control Panel", "AdvancedTab")
+        Assert.Equal("Show", Find(Of Button)("adv").Text)
+        Expect(1, IE & "Control Panel", "GeneralTab")
+
+        Press("adv")
+        Expect(0, IE & "Control Panel", "AdvancedTab")
+        Assert.Equal("Hide", Find(Of Button)("adv").Text)
+
+        Press("InternetOptionsReset")
+        Expect(0, IE & "Control Panel", "GeneralTab")
+        Assert.Equal("Hide", Find(Of Button)("gen").Text)
+    End Sub
+
+    <Fact>
+    Public Sub AdvancedApplyWritesOrDeletesStringsAndResetClears()
+        Open()
+        ' Display Inline Images is absent, so the deletion for an unticked ca4 must not stop Apply.
+        Tick("ca8", "ca7")
+        Press("caApply")
+        Assert.Null(Stored(IE & "Main", "Display Inline Images"))
+        Expect("no", IE & "Main", "UseClearType")
+        Expect(1, IE & "CaretBrowsing", "EnableOnStartup")
+
+        Tick("ca4")
+        Press("caApply")
+        Expect("no", IE & "Main", "Display Inline Images")
+        Box("ca4").Checked = False
+        Press("caApply")
+        Assert.Null(Stored(IE & "Main", "Display Inline Images"))
+
+        Press("caReset")
+        Assert.Null(Stored(IE & "Main", "UseClearType"))
+        Expect(0, IE & "CaretBrowsing", "EnableOnStartup")
+        Assert.False(Ticked("ca8"))
+        Assert.False(Ticked("ca7"))
+    End Sub
+
+    <Fact>
+    Public Sub SettingsTabApplyAndReset()
+        Open()
+        Tick("rs1", "rs7")
+        Press("rsApply")
+        Expect(1, IE & "Control Panel", "Accessibility")
+        Expect(1, IE & "Control Panel", "Connection Settings")
+        Expect(0, IE & "Control Panel", "Ratings")
+
+        Press("rsReset")
+        Expect(0, IE & "Control Panel", "Accessibility")
+        Expect(0, IE & "Control Panel", "Connection Settings")
+        Assert.False(Ticked("rs1"))
+        Assert.False(Ticked("rs7"))
+    End Sub
+
+End Class
+
+Public Class RestrictionsTests
+    Inherits FormTest
+
+    Private Const Tabbed As String = "Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing"
+
+    <Fact>
+    Public Sub BasicApplyIsReadBackAndResetUndoesIt()
+        Open()
+        Tick("r1", "r7", "r10")
+        Press("rApply")
+        Expect(1, IE & "Restrictions", "NoExtensionManagement")
+        Expect(0, IE & "Restrictions", "NoExternalBranding")
+        Expect(1, IE & "Control Panel", "FormSuggest")
+        Expect("no", IE & "Main", "Use FormSuggest")
+        Expect(0, Tabbed, "Enabled", Registry.LocalMachine)
+
+        ' r7 comes up ticked only with both of its values.
+        Open()
+        Assert.Equal({True, False, True, True}, {"r1", "r2", "r7", "r10"}.Select(AddressOf Ticked))
+        Store(IE & "Control Panel", "FormSuggest", 0)
+        Open()
+        Assert.False(Ticked("r7"))
+
+        Press("rReset")
+        Expect(0, IE & "Restrictions", "NoExtensionManagement")
+        Assert.Null(Stored(IE & "Main", "Use FormSuggest"))
+        Expect(1, Tabbed, "Enabled", Registry.LocalMachine)
+        Assert.False(Ticked("r1"))
+        Assert.False(Ticked("r10"))
+    End Sub
+
+    <Fact>
+    Public Sub MenuApplyAndReset()
+        Open()
+        Tick("bm1", "bm8")
+        Press("bmApply")
+        Expect(1, IE & "Restrictions", "NoBrowserOptions")
+        Expect(1, IE & "Restrictions", "NoFavorites")
+        Expect(0, IE & "Restrictions", "NoPrinting")
+
+        Press("bmReset")
+        Expect(0, IE & "Restrictions", "NoBrowserOptions")
+        Expect(0, IE & "Restrictions", "NoFavorites")
+        Assert.False(Ticked("bm1"))
+        Assert.False(Ticked("bm8"))
+    End Sub
+
+End Class
+
+Public Class RestoreDefaultsTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub PutsEveryGroupBackAndClearsTheBoxes()
+        Store(IE & "Restrictions", "NoFavorites", 1)
+        Store(IE & "Control Panel", "AdvancedTab", 1)
+        Store("Software\Microsoft\Internet Explorer", "Download Directory", "/tmp")
+        Store("Software\Microsoft\Internet Explorer\Main", "Window Title", "Mine")
+        Open()
+        Tick("t1", "ca4", "rs1", "set2")
+        Press("Button1")
+        Expect(0, IE & "Restrictions", "NoFavorites")
+        Expect(0, IE & "Control Panel", "AdvancedTab")
+        Expect(0, IE & "IEDevTools", "Disabled")
+        Expect(1, IE & "Privacy", "EnableInPrivateBrowsing")
+        Assert.Null(Stored("Software\Microsoft\Internet Explorer", "Download Directory"))
+        Expect("Windows Internet Explorer", "Software\Microsoft\Internet Explorer\Main", "Window Title")
+        Assert.Equal({False, False, False, False, False}, {"t1", "ca4", "rs1", "set2", "bm8"}.Select(AddressOf Ticked))
+        Assert.Equal("Hide", Find(Of Button)("adv").Text)
+        Assert.Equal("Windows Internet Explorer", Find(Of TextBox)("Title").Text)
+        Assert.Equal("Default", Find(Of TextBox)("DownDir").Text)
+    End Sub
+
+End Class
