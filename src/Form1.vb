@@ -257,4 +257,65 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Brings the Welcome page to the front and makes its link alone bold. The publisher's logo and
+    ''' name lead here too, since that page shows the author and the publisher.
+    ''' </summary>
+    Private Sub Welcome_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles Welcome.LinkClicked, PictureBox35.Click, LinkLabel47.LinkClicked
+        welcomepanel.BringToFront()
+        Welcome.Font = New System.Drawing.Font(Welcome.Font, FontStyle.Bold)
+        Toolbar.Font = New System.Drawing.Font(Toolbar.Font, FontStyle.Regular)
+        Control.Font = New System.Drawing.Font(Control.Font, FontStyle.Regular)
+        Restrictions.Font = New System.Drawing.Font(Restrictions.Font, FontStyle.Regular)
+        Settings.Font = New System.Drawing.Font(Settings.Font, FontStyle.Regular)
+    End Sub
+
+    ''' <summary>
+    ''' Brings the Toolbar page to the front and makes its link alone bold.
+    ''' </summary>
+    Private Sub Toolbar_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles Toolbar.LinkClicked
+        ToolPanel.BringToFront()
+        Welcome.Font = New System.Drawing.Font(Welcome.Font, FontStyle.Regular)
+        Toolbar.Font = New System.Drawing.Font(Toolbar.Font, FontStyle.Bold)
+        Control.Font = New System.Drawing.Font(Control.Font, FontStyle.Regular)
+        Restrictions.Font = New System.Drawing.Font(Restrictions.Font, FontStyle.Regular)
+        Settings.Font = New System.Drawing.Font(Settings.Font, FontStyle.Regular)
+    End Sub
+
+    ''' <summary>
+    ''' Brings the Control Panel page to the front and makes its link alone bold.
+    ''' </summary>
+    Private Sub Control_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles Control.LinkClicked
+        ControlPanel.BringToFront()
+        Welcome.Font = New System.Drawing.Font(Welcome.Font, FontStyle.Regular)
+        Toolbar.Font = New System.Drawing.Font(Toolbar.Font, FontStyle.Regular)
+        Control.Font = New System.Drawing.Font(Control.Font, FontStyle.Bold)
+        Restrictions.Font = New System.Drawing.Font(Restrictions.Font, FontStyle.Regular)
+        Settings.Font = New System.Drawing.Font(Settings.Font, FontStyle.Regular)
+    End Sub
+
+    ''' <summary>
+    ''' Brings the Restrictions page to the front and makes its link alone bold.
+    ''' </summary>
+    Private Sub Restrictions_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles Restrictions.LinkClicked
+        Respanel.BringToFront()
+        Welcome.Font = New System.Drawing.Font(Welcome.Font, FontStyle.Regular)
+        Toolbar.Font = New System.Drawing.Font(Toolbar.Font, FontStyle.Regular)
+        Control.Font = New System.Drawing.Font(Control.Font, FontStyle.Regular)
+        Restrictions.Font = New System.Drawing.Font(Restrictions.Font, FontStyle.Bold)
+        Settings.Font = New System.Drawing.Font(Settings.Font, FontStyle.Regular)
+    End Sub
+
+    ''' <summary>
+    ''' Brings the Settings page to the front and makes its link alone bold.
+    ''' </summary>
+    Private Sub Settings_LinkClicked(ByVal sender As Object, ByVal e As EventArgs) Handles Settings.LinkClicked
+        settingspanel.BringToFront()
+        Welcome.Font = New System.Drawing.Font(Welcome.Font, FontStyle.Regular)
+        Toolbar.Font = New System.Drawing.Font(Toolbar.Font, FontStyle.Regular)
+        Control.Font = New System.Drawing.Font(Control.Font, FontStyle.Regular)
+        Restrictions.Font = New System.Drawing.Font(Restrictions.Font, FontStyle.Regular)
+        Settings.Font = New System.Drawing.Font(Settings.Font, FontStyle.Bold)
+    End Sub
+
 End Class
