@@ -318,4 +318,200 @@ Partial Public Class Form1
         Settings.Font = New System.Drawing.Font(Settings.Font, FontStyle.Bold)
     End Sub
 
+    ''' <summary>
+    ''' Writes the six Settings boxes, the window title and the download directory. As in
+    ''' tApply_Click, an unticked box writes the other value, and set1 and set5 write 0 when ticked.
+    ''' </summary>
+    Private Sub sApply_Click(ByVal sender As Object, ByVal e As EventArgs) Handles sApply.Click
+        If set1.Checked Then
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\CommandBar")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CommandBar", True)
+            regkey.SetValue("ShowCompatibilityViewButton", 0)
+            regkey.Close()
+        Else
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\CommandBar")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CommandBar", True)
+            regkey.SetValue("ShowCompatibilityViewButton", 1)
+            regkey.Close()
+        End If
+
+        If set2.Checked Then
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Toolbars\Restrictions")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Toolbars\Restrictions", True)
+            regkey.SetValue("NoNavBar", 1)
+            regkey.Close()
+        Else
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Toolbars\Restrictions")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Toolbars\Restrictions", True)
+            regkey.SetValue("NoNavBar", 0)
+            regkey.Close()
+        End If
+
+        If set3.Checked Then
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Activities")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Activities", True)
+            regkey.SetValue("NoActivities", 1)
+            regkey.Close()
+        Else
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Activities")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Activities", True)
+            regkey.SetValue("NoActivities", 0)
+            regkey.Close()
+        End If
+
+        If set4.Checked Then
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Safety\PrivacIE")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
+            regkey.SetValue("DisableToolbars", 1)
+            regkey.Close()
+        Else
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Safety\PrivacIE")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
+            regkey.SetValue("DisableToolbars", 0)
+            regkey.Close()
+        End If
+
+        If set5.Checked Then
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Privacy")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Privacy", True)
+            regkey.SetValue("EnableInPrivateBrowsing", 0)
+            regkey.Close()
+        Else
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Privacy")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Privacy", True)
+            regkey.SetValue("EnableInPrivateBrowsing", 1)
+            regkey.Close()
+        End If
+
+        If set6.Checked Then
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Safety\PrivacIE")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
+            regkey.SetValue("DisableInPrivateBlocking", 1)
+            regkey.Close()
+        Else
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Safety\PrivacIE")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
+            regkey.SetValue("DisableInPrivateBlocking", 0)
+            regkey.Close()
+        End If
+
+        regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+        regkey.CreateSubKey("Microsoft\Internet Explorer\Main")
+        regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\Main", True)
+        regkey.SetValue("Window Title", Title.Text)
+        regkey.Close()
+
+        ' "Default" is what Form1_Load and Button1_Click show for no value, so it removes the value
+        ' rather than naming a folder. DeleteValue throws where the value is absent.
+        If DownDir.Text = "Default" Then
+            Try
+                regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+                regkey.CreateSubKey("Microsoft\Internet Explorer")
+                regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer", True)
+                regkey.DeleteValue("Download Directory")
+                regkey.Close()
+            Catch ex As Exception
+
+            End Try
+        Else
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Microsoft\Internet Explorer")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer", True)
+            regkey.SetValue("Download Directory", DownDir.Text)
+            regkey.Close()
+        End If
+
+        MsgBox("For changes to take effect, you will need to restart Internet Explorer")
+    End Sub
+
+    ''' <summary>
+    ''' Does what the Settings part of Button1_Click does, without launching the reset dialog.
+    ''' </summary>
+    Private Sub sReset_Click(ByVal sender As Object, ByVal e As EventArgs) Handles sReset.Click
+        regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+        regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\CommandBar")
+        regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CommandBar", True)
+        regkey.SetValue("ShowCompatibilityViewButton", 1)
+        regkey.Close()
+
+        regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+        regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Toolbars\Restrictions")
+        regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Toolbars\Restrictions", True)
+        regkey.SetValue("NoNavBar", 0)
+        regkey.Close()
+
+        regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+        regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Activities")
+        regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Activities", True)
+        regkey.SetValue("NoActivities", 0)
+        regkey.Close()
+
+        regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+        regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Safety\PrivacIE")
+        regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
+        regkey.SetValue("DisableToolbars", 0)
+        regkey.Close()
+
+        regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+        regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Privacy")
+        regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Privacy", True)
+        regkey.SetValue("EnableInPrivateBrowsing", 1)
+        regkey.Close()
+
+        regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+        regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Safety\PrivacIE")
+        regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
+        regkey.SetValue("DisableInPrivateBlocking", 0)
+        regkey.Close()
+
+        Try
+            regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Microsoft\Internet Explorer")
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer", True)
+            regkey.DeleteValue("Download Directory")
+            regkey.Close()
+        Catch ex As Exception
+
+        End Try
+        DownDir.Text = "Default"
+
+        Title.Text = "Windows Internet Explorer"
+        regkey = Registry.CurrentUser.OpenSubKey("Software", True)
+        regkey.CreateSubKey("Microsoft\Internet Explorer\Main")
+        regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer\Main", True)
+        regkey.SetValue("Window Title", "Windows Internet Explorer")
+        regkey.Close()
+
+        set1.CheckState = Windows.Forms.CheckState.Unchecked
+        set2.CheckState = Windows.Forms.CheckState.Unchecked
+        set3.CheckState = Windows.Forms.CheckState.Unchecked
+        set4.CheckState = Windows.Forms.CheckState.Unchecked
+        set5.CheckState = Windows.Forms.CheckState.Unchecked
+        set6.CheckState = Windows.Forms.CheckState.Unchecked
+
+        MsgBox("For changes to take effect, you will need to restart Internet Explorer")
+    End Sub
+
+    ''' <summary>
+    ''' Shows the picked folder in DownDir; nothing is written until Apply.
+    ''' </summary>
+    Private Sub Browse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Browse.Click
+        If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            path = FolderBrowserDialog1.SelectedPath
+            DownDir.Text = path
+        End If
+    End Sub
+
 End Class

@@ -48,17 +48,17 @@ Public MustInherit Class FormTest
     End Function
 
     ''' <summary>
-    ''' Picks the button's tab and presses the button. A timer closes the message box that the
-    ''' handler ends with, as every open form but Form1.
+    ''' Picks the button's tab and presses the button. A timer closes the message box or dialog
+    ''' that the handler shows, as every open form but Form1: with its OK button where accept is set.
     ''' </summary>
-    Protected Sub Press(name As String)
+    Protected Sub Press(name As String, Optional accept As Boolean = False)
         Dim button = Find(Of Button)(name)
         Dim page = TryCast(button.Parent, TabPage)
         If page IsNot Nothing Then CType(page.Parent, TabControl).SelectedTab = page
         Using closer As New Timer With {.Interval = 100}
             AddHandler closer.Tick, Sub()
                                         For Each other In Application.OpenForms.Cast(Of Form)().Where(Function(f) Not opened.Contains(f)).ToList()
-                                            other.Close()
+                                            If accept Then other.AcceptButton.PerformClick() Else other.Close()
                                         Next
                                     End Sub
             closer.Start()
