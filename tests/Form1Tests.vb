@@ -123,7 +123,7 @@ End Class
 Public Class RestrictionsTests
     Inherits FormTest
 
-    Private Const Tabbed As String = "Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing"
+    Private Const Tabbed As String = IE & "TabbedBrowsing"
 
     <Fact>
     Public Sub BasicApplyIsReadBackAndResetUndoesIt()
@@ -176,8 +176,8 @@ Public Class RestoreDefaultsTests
     Public Sub PutsEveryGroupBackAndClearsTheBoxes()
         Store(IE & "Restrictions", "NoFavorites", 1)
         Store(IE & "Control Panel", "AdvancedTab", 1)
-        Store("Software\Microsoft\Internet Explorer", "Download Directory", "/tmp")
-        Store("Software\Microsoft\Internet Explorer\Main", "Window Title", "Mine")
+        Store(Browser, "Download Directory", "/tmp")
+        Store(Browser & "\Main", "Window Title", "Mine")
         Open()
         Tick("t1", "ca4", "rs1", "set2")
         Press("Button1")
@@ -185,8 +185,8 @@ Public Class RestoreDefaultsTests
         Expect(0, IE & "Control Panel", "AdvancedTab")
         Expect(0, IE & "IEDevTools", "Disabled")
         Expect(1, IE & "Privacy", "EnableInPrivateBrowsing")
-        Assert.Null(Stored("Software\Microsoft\Internet Explorer", "Download Directory"))
-        Expect("Windows Internet Explorer", "Software\Microsoft\Internet Explorer\Main", "Window Title")
+        Assert.Null(Stored(Browser, "Download Directory"))
+        Expect("Windows Internet Explorer", Browser & "\Main", "Window Title")
         Assert.Equal({False, False, False, False, False}, {"t1", "ca4", "rs1", "set2", "bm8"}.Select(AddressOf Ticked))
         Assert.Equal("Hide", Find(Of Button)("adv").Text)
         Assert.Equal("Windows Internet Explorer", Find(Of TextBox)("Title").Text)

@@ -9,6 +9,7 @@ Public MustInherit Class FormTest
     Implements IDisposable
 
     Protected Const IE As String = "Software\Policies\Microsoft\Internet Explorer\"
+    Protected Const Browser As String = "Software\Microsoft\Internet Explorer"
     Protected Const Explorer As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
 
     Private ReadOnly opened As New List(Of Form)

@@ -3,8 +3,6 @@ Imports System.Reflection
 Public Class SettingsTests
     Inherits FormTest
 
-    Private Const Browser As String = "Software\Microsoft\Internet Explorer"
-
     <Fact>
     Public Sub ApplyIsReadBackAndResetRestoresTheDefaults()
         ' Form1_Load reads set1 to set3 only where every key of their group exists.
