@@ -20,41 +20,41 @@ Partial Public Class Form1
         'disable dev tools
         Try
             ' Passing True opens the key for writing; if that access is refused the open throws
-            ' and lands in the Catch like a missing key.
+            ' and lands in the Catch.
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\IEDevTools", True)
             ' GetValue returns Nothing for a missing value, and assigning Nothing to an Integer
-            ' gives 0. A missing key makes OpenSubKey return Nothing, so GetValue throws and the
-            ' Catch unticks all eight boxes, even ones whose values exist.
-            toolbarnum(1) = regkey.GetValue("Disabled")
+            ' gives 0. A missing key makes OpenSubKey return Nothing, and ?. then reads Nothing
+            ' too, so each box shows its own value whichever of the other keys exist.
+            toolbarnum(1) = regkey?.GetValue("Disabled")
             'IF NO COMMAND BAR IS 0
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CommandBar", True)
-            toolbarnum(2) = regkey.GetValue("CommandBarEnabled")
+            toolbarnum(2) = If(regkey?.GetValue("CommandBarEnabled"), 1)
             'if display status bar is 0
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Main", True)
-            toolbarnum(3) = regkey.GetValue("StatusBarWeb")
+            toolbarnum(3) = If(regkey?.GetValue("StatusBarWeb"), 1)
             'tooblarlock
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Toolbar", True)
-            toolbarnum(4) = regkey.GetValue("Locked")
+            toolbarnum(4) = regkey?.GetValue("Locked")
             'NOBANDCUSTOMIZE
             regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True)
-            toolbarnum(5) = regkey.GetValue("NoBandCustomize")
+            toolbarnum(5) = regkey?.GetValue("NoBandCustomize")
             'NOTOOLBARCUSTOMIZE
             regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Policies\Explorer", True)
-            toolbarnum(6) = regkey.GetValue("NoToolbarCustomize")
+            toolbarnum(6) = regkey?.GetValue("NoToolbarCustomize")
             'Text OPTIONS
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CommandBar", True)
-            toolbarnum(7) = regkey.GetValue("TextOption")
+            toolbarnum(7) = If(regkey?.GetValue("TextOption"), 1)
             'SmallIcons
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CommandBar", True)
-            toolbarnum(8) = regkey.GetValue("SmallIcons")
+            toolbarnum(8) = If(regkey?.GetValue("SmallIcons"), 1)
             If toolbarnum(1) = 1 Then
                 t1.CheckState = CheckState.Checked
             Else
                 t1.CheckState = CheckState.Unchecked
             End If
 
-            ' A missing value reads as 0, so boxes tested against 0 (t2, t3, t7, t8) come up
-            ' ticked when the policy is absent.
+            ' Boxes tested against 0 (t2, t3, t7, t8) read a missing value as 1, so they come up
+            ' unticked when the policy is absent.
             If toolbarnum(2) = 0 Then
                 t2.CheckState = CheckState.Checked
             Else
@@ -109,21 +109,21 @@ Partial Public Class Form1
         'DisableCompatibilityViewButton
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CommandBar", True)
-            consnum(1) = regkey.GetValue("ShowCompatibilityViewButton")
+            consnum(1) = If(regkey?.GetValue("ShowCompatibilityViewButton"), 1)
             'HIDE NAV BAR
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Toolbars\Restrictions", True)
-            consnum(2) = regkey.GetValue("NoNavBar")
+            consnum(2) = regkey?.GetValue("NoNavBar")
             'DISABLE ACTIVITIES
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Activities", True)
-            consnum(3) = regkey.GetValue("NoActivities")
-            'disable downloads
-            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Restrictions", True)
-            consnum(4) = regkey.GetValue("NoSelectDownloadDir")
+            consnum(3) = regkey?.GetValue("NoActivities")
+            'disable toolbars and extensions when InPrivate Browsing starts
+            regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
+            consnum(4) = regkey?.GetValue("DisableToolbars")
             'HIDE proxy
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Control Panel", True)
-            consnum(5) = regkey.GetValue("Proxy")
-            ' set1 ticks when ShowCompatibilityViewButton is 0, so an absent value ticks it as
-            ' well.
+            consnum(5) = regkey?.GetValue("Proxy")
+            ' set1 ticks when ShowCompatibilityViewButton is 0; an absent value reads as 1, the
+            ' button shown.
             If consnum(1) = 0 Then
                 set1.CheckState = CheckState.Checked
             Else
@@ -143,9 +143,9 @@ Partial Public Class Form1
             End If
 
             If consnum(4) = 1 Then
-                set5.CheckState = CheckState.Checked
+                set4.CheckState = CheckState.Checked
             Else
-                set5.CheckState = CheckState.Unchecked
+                set4.CheckState = CheckState.Unchecked
             End If
 
         Catch ex As Exception
@@ -168,8 +168,6 @@ Partial Public Class Form1
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Privacy", True)
             consnum(5) = regkey.GetValue("EnableInPrivateBrowsing")
 
-            ' This block runs after the control panel block, so it decides the final state of set5
-            ' and replaces the state set from NoSelectDownloadDir.
             If consnum(5) = 0 Then
                 set5.CheckState = CheckState.Checked
             Else
@@ -214,7 +212,7 @@ Partial Public Class Form1
         'Download directory
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer", True)
-            dirpath = regkey.GetValue("Download Directory")
+            dirpath = regkey.GetValue("Download Directory", "Default")
             DownDir.Text = dirpath
             regkey.Close()
         Catch ex As Exception
@@ -226,37 +224,37 @@ Partial Public Class Form1
         'restrictions
         'Extensions
         Try
-            ' One Try covers all reads in this group across six keys, so the first missing key
-            ' skips every later read and the Catch unticks all nine boxes.
+            ' One Try covers all reads in this group across seven keys. A missing key reads as
+            ' missing values through ?., so it does not skip the reads of the others.
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Restrictions", True)
-            extnum(1) = regkey.GetValue("NoExtensionManagement")
+            extnum(1) = regkey?.GetValue("NoExtensionManagement")
             'EXCLUDE BRANDING
-            extnum(2) = regkey.GetValue("NoExternalBranding")
+            extnum(2) = regkey?.GetValue("NoExternalBranding")
 
             ' This handle serves Advanced, FormSuggest and Connwiz Admin Lock until the next open
             ' replaces it.
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Control Panel", True)
-            extnum(3) = regkey.GetValue("Advanced")
-            extnum(7) = regkey.GetValue("FormSuggest")
+            extnum(3) = regkey?.GetValue("Advanced")
+            extnum(7) = regkey?.GetValue("FormSuggest")
             'Form Advanced
             'Info
-            extnum(6) = regkey.GetValue("Connwiz Admin Lock")
+            extnum(6) = regkey?.GetValue("Connwiz Admin Lock")
             'connection settings locked
             'restrict open last session
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Recovery", True)
-            extnum(4) = regkey.GetValue("NoReopenLastSession")
+            extnum(4) = regkey?.GetValue("NoReopenLastSession")
             'don't allow changing of search provider
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Infodelivery\Restrictions", True)
-            extnum(5) = regkey.GetValue("NoChangeDefaultSearchProvider")
+            extnum(5) = regkey?.GetValue("NoChangeDefaultSearchProvider")
             'Form Suggestion was Y/n Do you want to turn on formsuggest
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Main", True)
-            strval2(1) = regkey.GetValue("Use FormSuggest")
+            strval2(1) = regkey?.GetValue("Use FormSuggest")
             'url Suggestion was Y/n Do you want to turn on Suggestion
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\CurrentVersion\Explorer\AutoComplete", True)
-            strval2(2) = regkey.GetValue("AutoSuggest")
+            strval2(2) = regkey?.GetValue("AutoSuggest")
             'disable tabbed browsing
             regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
-            extnum(10) = regkey.GetValue("Enabled")
+            extnum(10) = If(regkey?.GetValue("Enabled"), 1)
             If extnum(1) = 1 Then
                 r1.CheckState = CheckState.Checked
             Else
@@ -303,8 +301,7 @@ Partial Public Class Form1
             Else
                 r9.CheckState = CheckState.Unchecked
             End If
-            ' Tabbed browsing counts as disabled when Enabled is 0, which includes a missing
-            ' value.
+            ' Tabbed browsing counts as disabled when Enabled is 0; a missing value reads as 1.
             If extnum(10) = 0 Then
                 r10.CheckState = CheckState.Checked
             Else
@@ -349,7 +346,7 @@ Partial Public Class Form1
 
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\CurrentVersion\Internet Settings\Cache", True)
-            settingsnum(3) = regkey.GetValue("Persistent")
+            settingsnum(3) = If(regkey?.GetValue("Persistent"), 1)
 
         Catch ex As Exception
             ca3.CheckState = CheckState.Unchecked
@@ -376,7 +373,7 @@ Partial Public Class Form1
 
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\CurrentVersion\Internet Settings", True)
-            settingsnum(9) = regkey.GetValue("SecureProtocols")
+            settingsnum(9) = If(regkey?.GetValue("SecureProtocols"), 1)
         Catch ex As Exception
 
             ca9.CheckState = CheckState.Unchecked
@@ -384,7 +381,8 @@ Partial Public Class Form1
 
 
         ' These checks run after all the Try blocks above, so they replace whatever those Catch
-        ' branches set. A value that could not be read stays 0, which ticks ca1, ca3 and ca9.
+        ' branches set. A NoUpdateCheck that could not be read stays 0, which ticks ca1; ca3 and
+        ' ca9 read a missing value as 1, which leaves them unticked.
         If settingsnum(1) = 0 Then
             ca1.CheckState = CheckState.Checked
         Else

@@ -20,10 +20,23 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub MissingKeysLeaveTheOtherValuesOfTheirGroupShown()
+        ' No IEDevTools key, no CommandBarEnabled or SmallIcons value, no tabbed browsing key.
+        Store(IE & "Toolbar", "Locked", 1)
+        Store(IE & "CommandBar", "TextOption", 0)
+        Store(IE & "Restrictions", "NoExtensionManagement", 1)
+        Store(IE & "Toolbars\Restrictions", "NoNavBar", 1)
+        Open()
+        Assert.Equal({False, False, False, True, False, False, True, False},
+                     {"t1", "t2", "t3", "t4", "t5", "t6", "t7", "t8"}.Select(AddressOf Ticked))
+        Assert.Equal({True, False, False, True}, {"r1", "r10", "set1", "set2"}.Select(AddressOf Ticked))
+    End Sub
+
+    <Fact>
     Public Sub WithNoKeysBoxesComeUpUntickedAndCaptionsReadHide()
         Open()
-        For Each name In {"t1", "t2", "t3", "t4", "t5", "t6", "t7", "t8", "set1", "set2", "set3", "set5", "set6",
-                          "r1", "r2", "r3", "r7", "r9", "r10", "bm1", "bm8", "rs1", "rs10", "ca2", "ca4", "ca8"}
+        For Each name In {"t1", "t2", "t3", "t4", "t5", "t6", "t7", "t8", "set1", "set2", "set3", "set4", "set5", "set6",
+                          "r1", "r2", "r3", "r7", "r9", "r10", "bm1", "bm8", "rs1", "rs10", "ca2", "ca3", "ca4", "ca8", "ca9"}
             Assert.False(Ticked(name), name)
         Next
         For Each name In {"adv", "con", "cont", "gen", "pri", "pro", "sec"}

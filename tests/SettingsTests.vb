@@ -5,25 +5,22 @@ Public Class SettingsTests
 
     <Fact>
     Public Sub ApplyIsReadBackAndResetRestoresTheDefaults()
-        ' Form1_Load reads set1 to set3 only where every key of their group exists.
-        Store(IE & "Restrictions", "NoSelectDownloadDir", 0)
-        Store(IE & "Control Panel", "Proxy", 0)
         Open()
-        Tick("set1", "set2", "set5", "set6")
+        Tick("set1", "set2", "set4", "set5", "set6")
         Find(Of TextBox)("Title").Text = "My Browser"
         Find(Of TextBox)("DownDir").Text = "/tmp/downloads"
         Press("sApply")
         Expect(0, IE & "CommandBar", "ShowCompatibilityViewButton")
         Expect(1, IE & "Toolbars\Restrictions", "NoNavBar")
         Expect(0, IE & "Activities", "NoActivities")
-        Expect(0, IE & "Safety\PrivacIE", "DisableToolbars")
+        Expect(1, IE & "Safety\PrivacIE", "DisableToolbars")
         Expect(0, IE & "Privacy", "EnableInPrivateBrowsing")
         Expect(1, IE & "Safety\PrivacIE", "DisableInPrivateBlocking")
         Expect("My Browser", Browser & "\Main", "Window Title")
         Expect("/tmp/downloads", Browser, "Download Directory")
 
         Open()
-        Assert.Equal({True, True, False, True, True}, {"set1", "set2", "set3", "set5", "set6"}.Select(AddressOf Ticked))
+        Assert.Equal({True, True, False, True, True, True}, {"set1", "set2", "set3", "set4", "set5", "set6"}.Select(AddressOf Ticked))
         Assert.Equal("My Browser", Find(Of TextBox)("Title").Text)
         Assert.Equal("/tmp/downloads", Find(Of TextBox)("DownDir").Text)
 
@@ -34,7 +31,7 @@ Public Class SettingsTests
         Expect(0, IE & "Safety\PrivacIE", "DisableInPrivateBlocking")
         Expect("Windows Internet Explorer", Browser & "\Main", "Window Title")
         Assert.Null(Stored(Browser, "Download Directory"))
-        Assert.Equal({False, False, False, False}, {"set1", "set2", "set5", "set6"}.Select(AddressOf Ticked))
+        Assert.Equal({False, False, False, False, False}, {"set1", "set2", "set4", "set5", "set6"}.Select(AddressOf Ticked))
         Assert.Equal("Windows Internet Explorer", Find(Of TextBox)("Title").Text)
         Assert.Equal("Default", Find(Of TextBox)("DownDir").Text)
     End Sub
