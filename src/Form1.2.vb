@@ -215,8 +215,8 @@ Partial Public Class Form1
 
             End Try
         End If
-        ' A checked box writes 0 to SecureProtocols and an unchecked box writes 1; caReset also
-        ' writes 1.
+        ' A checked box writes 0 to SecureProtocols, no secure protocol. An unchecked box writes
+        ' &HA0, the flags of SSL 3.0 (&H20) and TLS 1.0 (&H80), as caReset does.
         If ca9.Checked = True Then
             regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software", True)
             regkey.CreateSubKey("Policies\Microsoft\Windows\CurrentVersion\Internet Settings")
@@ -227,7 +227,7 @@ Partial Public Class Form1
             regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software", True)
             regkey.CreateSubKey("Policies\Microsoft\Windows\CurrentVersion\Internet Settings")
             regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\CurrentVersion\Internet Settings", True)
-            regkey.SetValue("SecureProtocols", 1)
+            regkey.SetValue("SecureProtocols", &HA0)
             regkey.Close()
         End If
         ' The writes above happen one at a time with no rollback. If an unguarded step throws, the
@@ -244,16 +244,16 @@ Partial Public Class Form1
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software", True)
         regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Main")
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Main", True)
-        ' For ca1, ca3, ca4, ca7, ca8 and ca9, the values below are the same ones caApply writes
-        ' or deletes for an unchecked box. That keeps the cleared checkboxes at the end consistent
-        ' with the registry.
+        ' For ca1, ca2, ca3, ca4, ca7, ca8 and ca9, the values below are the same ones caApply
+        ' writes or deletes for an unchecked box. That keeps the cleared checkboxes at the end
+        ' consistent with the registry.
         regkey.SetValue("NoUpdateCheck", 1)
         regkey.Close()
 
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software", True)
         regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Control Panel")
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Control Panel", True)
-        regkey.SetValue("ResetWebSettings", 0)
+        regkey.SetValue("DisableRIED", 0)
         regkey.Close()
 
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software", True)
@@ -293,7 +293,7 @@ Partial Public Class Form1
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software", True)
         regkey.CreateSubKey("Policies\Microsoft\Windows\CurrentVersion\Internet Settings")
         regkey = My.Computer.Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\CurrentVersion\Internet Settings", True)
-        regkey.SetValue("SecureProtocols", 1)
+        regkey.SetValue("SecureProtocols", &HA0)
         regkey.Close()
 
         ' Setting CheckState only changes the form. Nothing is written until the next apply, which

@@ -67,7 +67,7 @@ Partial Public Class Form1
         regkey = Registry.CurrentUser.OpenSubKey("Software", True)
         regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\Control Panel")
         regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Control Panel", True)
-        regkey.SetValue("ResetWebSettings", 0)
+        regkey.SetValue("DisableRIED", 0)
         regkey.Close()
 
         'disable save www page complete in temp folder
@@ -111,7 +111,7 @@ Partial Public Class Form1
         regkey = Registry.CurrentUser.OpenSubKey("Software", True)
         regkey.CreateSubKey("Policies\Microsoft\Windows\CurrentVersion\Internet Settings")
         regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\CurrentVersion\Internet Settings", True)
-        regkey.SetValue("SecureProtocols", 1)
+        regkey.SetValue("SecureProtocols", &HA0)
         regkey.Close()
 
         'disable tabs (advanced)

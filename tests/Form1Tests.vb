@@ -95,11 +95,14 @@ Public Class ControlPanelTests
     Public Sub AdvancedApplyWritesOrDeletesStringsAndResetClears()
         Open()
         ' Display Inline Images is absent, so the deletion for an unticked ca4 must not stop Apply.
-        Tick("ca8", "ca7")
+        Tick("ca8", "ca7", "ca2")
         Press("caApply")
         Assert.Null(Stored(IE & "Main", "Display Inline Images"))
         Expect("no", IE & "Main", "UseClearType")
         Expect(1, IE & "CaretBrowsing", "EnableOnStartup")
+        Expect(1, IE & "Control Panel", "DisableRIED")
+        ' An unticked "Turn off Encryption support" keeps SSL 3.0 and TLS 1.0 on.
+        Expect(&HA0, Protocols, "SecureProtocols")
 
         Tick("ca4")
         Press("caApply")
@@ -111,8 +114,11 @@ Public Class ControlPanelTests
         Press("caReset")
         Assert.Null(Stored(IE & "Main", "UseClearType"))
         Expect(0, IE & "CaretBrowsing", "EnableOnStartup")
+        Expect(0, IE & "Control Panel", "DisableRIED")
+        Expect(&HA0, Protocols, "SecureProtocols")
         Assert.False(Ticked("ca8"))
         Assert.False(Ticked("ca7"))
+        Assert.False(Ticked("ca2"))
     End Sub
 
     <Fact>
@@ -191,6 +197,7 @@ Public Class RestoreDefaultsTests
         Store(IE & "Control Panel", "AdvancedTab", 1)
         Store(Browser, "Download Directory", "/tmp")
         Store(Browser & "\Main", "Window Title", "Mine")
+        Store(IE & "Control Panel", "DisableRIED", 1)
         Open()
         Tick("t1", "ca4", "rs1", "set2")
         Press("Button1")
@@ -198,6 +205,8 @@ Public Class RestoreDefaultsTests
         Expect(0, IE & "Control Panel", "AdvancedTab")
         Expect(0, IE & "IEDevTools", "Disabled")
         Expect(1, IE & "Privacy", "EnableInPrivateBrowsing")
+        Expect(0, IE & "Control Panel", "DisableRIED")
+        Expect(&HA0, Protocols, "SecureProtocols")
         Assert.Null(Stored(Browser, "Download Directory"))
         Expect("Windows Internet Explorer", Browser & "\Main", "Window Title")
         Assert.Equal({False, False, False, False, False}, {"t1", "ca4", "rs1", "set2", "bm8"}.Select(AddressOf Ticked))

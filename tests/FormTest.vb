@@ -11,6 +11,7 @@ Public MustInherit Class FormTest
     Protected Const IE As String = "Software\Policies\Microsoft\Internet Explorer\"
     Protected Const Browser As String = "Software\Microsoft\Internet Explorer"
     Protected Const Explorer As String = "Software\Microsoft\Windows\CurrentVersion\Policies\Explorer"
+    Protected Const Protocols As String = "Software\Policies\Microsoft\Windows\CurrentVersion\Internet Settings"
 
     Private ReadOnly opened As New List(Of Form)
     Protected Form As Form
