@@ -163,22 +163,26 @@ Partial Public Class Form1
 
         ' The sense is inverted: a checked box writes Enabled = 0 and an unchecked box writes 1.
         ' This key sits under HKEY_LOCAL_MACHINE, so it applies to every user on the machine.
-        If r10.Checked = True Then
-            ' Opening HKEY_LOCAL_MACHINE\Software for writing needs administrator rights. Without
-            ' them this call throws, and the message below is never shown.
-            regkey = Registry.LocalMachine.OpenSubKey("Software", True)
-            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\TabbedBrowsing")
-            regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
-            regkey.SetValue("Enabled", 0)
-            regkey.Close()
-        Else
-            regkey = Registry.LocalMachine.OpenSubKey("Software", True)
-            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\TabbedBrowsing")
-            regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
-            regkey.SetValue("Enabled", 1)
-            regkey.Close()
-        End If
-        ' Only reached when every write above succeeded.
+        Try
+            If r10.Checked = True Then
+                ' Opening HKEY_LOCAL_MACHINE\Software for writing needs administrator rights.
+                ' Without them this call throws, and the Catch tells the user.
+                regkey = Registry.LocalMachine.OpenSubKey("Software", True)
+                regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\TabbedBrowsing")
+                regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
+                regkey.SetValue("Enabled", 0)
+                regkey.Close()
+            Else
+                regkey = Registry.LocalMachine.OpenSubKey("Software", True)
+                regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\TabbedBrowsing")
+                regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
+                regkey.SetValue("Enabled", 1)
+                regkey.Close()
+            End If
+        Catch ex As Exception
+            MsgBox("Turn off Tabbed Browsing applies to every user and could not be changed: " & ex.Message)
+        End Try
+        ' Reached when every unguarded write above succeeded.
         MsgBox("For changes to take effect, you will need to restart Internet Explorer")
     End Sub
 
@@ -188,13 +192,17 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub rReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rReset.Click
         ' The machine-wide tabbed browsing value is written first. If the process lacks the rights
-        ' to open HKEY_LOCAL_MACHINE for writing, this throws and none of the per-user resets
-        ' below run.
-        regkey = Registry.LocalMachine.OpenSubKey("Software", True)
-        regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\TabbedBrowsing")
-        regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
-        regkey.SetValue("Enabled", 1)
-        regkey.Close()
+        ' to open HKEY_LOCAL_MACHINE for writing, the user is told and the per-user resets below
+        ' still run.
+        Try
+            regkey = Registry.LocalMachine.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\TabbedBrowsing")
+            regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
+            regkey.SetValue("Enabled", 1)
+            regkey.Close()
+        Catch ex As Exception
+            MsgBox("Turn off Tabbed Browsing applies to every user and could not be changed: " & ex.Message)
+        End Try
 
         ' Deleting, not writing, matches what Apply does for an unchecked AutoSuggest box. The
         ' value may already be absent, so the throw is swallowed.

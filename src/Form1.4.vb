@@ -10,9 +10,9 @@ Partial Public Class Form1
     ''' <summary>
     ''' Puts every browser policy this form manages back to its default, then clears the matching
     ''' checkboxes and labels. Registry writes and form updates are interleaved, and only the value
-    ''' deletions and the final launch are wrapped in Try. Any other failure therefore ends the
-    ''' handler part way: earlier keys stay reset, later ones keep their old values, and the restart
-    ''' message never appears.
+    ''' deletions, the machine-wide tabbed browsing value and the final launch are wrapped in Try.
+    ''' Any other failure therefore ends the handler part way: earlier keys stay reset, later ones
+    ''' keep their old values, and the restart message never appears.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
@@ -230,11 +230,17 @@ Partial Public Class Form1
         bm8.CheckState = CheckState.Unchecked
 
         'enable tab browing
-        regkey = Registry.LocalMachine.OpenSubKey("Software", True)
-        regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\TabbedBrowsing")
-        regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
-        regkey.SetValue("Enabled", 1)
-        regkey.Close()
+        ' Writing under HKEY_LOCAL_MACHINE needs administrator rights. Without them the user is
+        ' told, and the per-user defaults below are still restored.
+        Try
+            regkey = Registry.LocalMachine.OpenSubKey("Software", True)
+            regkey.CreateSubKey("Policies\Microsoft\Internet Explorer\TabbedBrowsing")
+            regkey = Registry.LocalMachine.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\TabbedBrowsing", True)
+            regkey.SetValue("Enabled", 1)
+            regkey.Close()
+        Catch x As Exception
+            MsgBox("Turn off Tabbed Browsing applies to every user and could not be changed: " & x.Message)
+        End Try
 
         'autosuggest
         Try

@@ -170,6 +170,41 @@ Public Class RestrictionsTests
         Assert.False(Ticked("r10"))
     End Sub
 
+    ''' <summary>
+    ''' A file where the machine hive keeps its policy key makes every write there fail, as it fails
+    ''' for a user without administrator rights: Apply, Reset and Restore Defaults still write the
+    ''' user's own settings.
+    ''' </summary>
+    <Fact>
+    Public Sub WithoutRightsOnTheMachineHiveTheUserSettingsAreStillWritten()
+        Dim software = IO.Path.Combine(If(Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH"), "/etc/mono/registry"), "LocalMachine", "software")
+        IO.Directory.CreateDirectory(software)
+        Dim blocker = IO.Path.Combine(software, "policies")
+        IO.File.WriteAllText(blocker, "")
+        Try
+            Open()
+            Tick("r1", "r10")
+            Press("rApply")
+            Expect(1, IE & "Restrictions", "NoExtensionManagement")
+            Open()
+            Assert.True(Ticked("r1"))
+
+            Press("rReset")
+            Expect(0, IE & "Restrictions", "NoExtensionManagement")
+            Assert.False(Ticked("r1"))
+
+            Store(IE & "Control Panel", "Advanced", 1)
+            Tick("r1", "set2")
+            Press("Button1")
+            Expect(0, IE & "Control Panel", "Advanced")
+            Expect(1, IE & "CommandBar", "ShowCompatibilityViewButton")
+            Assert.False(Ticked("r1"))
+            Assert.False(Ticked("set2"))
+        Finally
+            IO.File.Delete(blocker)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub MenuApplyAndReset()
         Open()
