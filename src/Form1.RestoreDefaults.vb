@@ -1,7 +1,3 @@
-Imports System.Security
-Imports System.Security.Permissions
-Imports System.IO
-Imports System
 Imports Microsoft.Win32
 
 Partial Public Class Form1
