@@ -7,7 +7,7 @@ Partial Public Class Form1
     ''' writes the "off" state, so Apply overwrites any earlier value rather than leaving it. Most
     ''' values go under HKEY_CURRENT_USER and affect only the signed-in user.
     ''' </summary>
-    Private Sub rApply_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rApply.Click
+    Private Sub rApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rApply.Click
         ' Each block follows the same order. Create the policy path under Software first, then
         ' reopen that full path for writing. CreateSubKey builds any missing levels and does
         ' nothing if they already exist, so running it twice is harmless.
