@@ -8,9 +8,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Dim x(n) gives indices 0 to n; index 0 is left unused so index k lines up with the
-        ' control numbered k. strarr is Integer too, so a stored value that is not numeric throws
+        ' control numbered k. The arrays are Integer, so a stored value that is not numeric throws
         ' InvalidCastException into that group's Catch.
-        Dim toolbarnum(8), extnum(10), consnum(6), settingsnum(11), restnum(8), strarr(8), contnum(10) As Integer
+        Dim toolbarnum(8), extnum(10), settingsnum(6), advancednum(11), restnum(8), tabnum(8), contnum(10) As Integer
         ' An entry stays Nothing when its value is missing; Nothing compared to "no" is False, so
         ' the related box stays unticked.
         Dim strval(3), strval2(3) As String
@@ -109,40 +109,40 @@ Partial Public Class Form1
         'DisableCompatibilityViewButton
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CommandBar", True)
-            consnum(1) = If(regkey?.GetValue("ShowCompatibilityViewButton"), 1)
+            settingsnum(1) = If(regkey?.GetValue("ShowCompatibilityViewButton"), 1)
             'HIDE NAV BAR
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Toolbars\Restrictions", True)
-            consnum(2) = regkey?.GetValue("NoNavBar")
+            settingsnum(2) = regkey?.GetValue("NoNavBar")
             'DISABLE ACTIVITIES
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Activities", True)
-            consnum(3) = regkey?.GetValue("NoActivities")
+            settingsnum(3) = regkey?.GetValue("NoActivities")
             'disable toolbars and extensions when InPrivate Browsing starts
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
-            consnum(4) = regkey?.GetValue("DisableToolbars")
+            settingsnum(4) = regkey?.GetValue("DisableToolbars")
             'HIDE proxy
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Control Panel", True)
-            consnum(5) = regkey?.GetValue("Proxy")
+            settingsnum(5) = regkey?.GetValue("Proxy")
             ' set1 ticks when ShowCompatibilityViewButton is 0; an absent value reads as 1, the
             ' button shown.
-            If consnum(1) = 0 Then
+            If settingsnum(1) = 0 Then
                 set1.CheckState = CheckState.Checked
             Else
                 set1.CheckState = CheckState.Unchecked
             End If
 
-            If consnum(2) = 1 Then
+            If settingsnum(2) = 1 Then
                 set2.CheckState = CheckState.Checked
             Else
                 set2.CheckState = CheckState.Unchecked
             End If
 
-            If consnum(3) = 1 Then
+            If settingsnum(3) = 1 Then
                 set3.CheckState = CheckState.Checked
             Else
                 set3.CheckState = CheckState.Unchecked
             End If
 
-            If consnum(4) = 1 Then
+            If settingsnum(4) = 1 Then
                 set4.CheckState = CheckState.Checked
             Else
                 set4.CheckState = CheckState.Unchecked
@@ -166,9 +166,9 @@ Partial Public Class Form1
         'disable private
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Privacy", True)
-            consnum(5) = regkey.GetValue("EnableInPrivateBrowsing")
+            settingsnum(5) = regkey.GetValue("EnableInPrivateBrowsing")
 
-            If consnum(5) = 0 Then
+            If settingsnum(5) = 0 Then
                 set5.CheckState = CheckState.Checked
             Else
                 set5.CheckState = CheckState.Unchecked
@@ -181,9 +181,9 @@ Partial Public Class Form1
 
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Safety\PrivacIE", True)
-            consnum(6) = regkey.GetValue("DisableInPrivateBlocking")
+            settingsnum(6) = regkey.GetValue("DisableInPrivateBlocking")
 
-            If consnum(6) = 1 Then
+            If settingsnum(6) = 1 Then
                 set6.CheckState = CheckState.Checked
             Else
                 set6.CheckState = CheckState.Unchecked
@@ -325,7 +325,7 @@ Partial Public Class Form1
             ' NoUpdateCheck and UseClearType share this key; a failure here unticks ca1 and ca8
             ' before the checks below set them again.
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Main", True)
-            settingsnum(1) = regkey.GetValue("NoUpdateCheck")
+            advancednum(1) = regkey.GetValue("NoUpdateCheck")
 
             strval(2) = regkey.GetValue("UseClearType")
         Catch ex As Exception
@@ -336,7 +336,7 @@ Partial Public Class Form1
         'DISABLE RIED for customizations
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Control Panel", True)
-            settingsnum(2) = regkey.GetValue("DisableRIED")
+            advancednum(2) = regkey.GetValue("DisableRIED")
 
         Catch ex As Exception
 
@@ -346,7 +346,7 @@ Partial Public Class Form1
 
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\CurrentVersion\Internet Settings\Cache", True)
-            settingsnum(3) = If(regkey?.GetValue("Persistent"), 1)
+            advancednum(3) = If(regkey?.GetValue("Persistent"), 1)
 
         Catch ex As Exception
             ca3.CheckState = CheckState.Unchecked
@@ -363,7 +363,7 @@ Partial Public Class Form1
         'caret browsing
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\CaretBrowsing", True)
-            settingsnum(7) = regkey.GetValue("EnableOnStartup")
+            advancednum(7) = regkey.GetValue("EnableOnStartup")
 
         Catch ex As Exception
 
@@ -373,7 +373,7 @@ Partial Public Class Form1
 
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Windows\CurrentVersion\Internet Settings", True)
-            settingsnum(9) = If(regkey?.GetValue("SecureProtocols"), 1)
+            advancednum(9) = If(regkey?.GetValue("SecureProtocols"), 1)
         Catch ex As Exception
 
             ca9.CheckState = CheckState.Unchecked
@@ -383,19 +383,19 @@ Partial Public Class Form1
         ' These checks run after all the Try blocks above, so they replace whatever those Catch
         ' branches set. A NoUpdateCheck that could not be read stays 0, which ticks ca1; ca3 and
         ' ca9 read a missing value as 1, which leaves them unticked.
-        If settingsnum(1) = 0 Then
+        If advancednum(1) = 0 Then
             ca1.CheckState = CheckState.Checked
         Else
             ca1.CheckState = CheckState.Unchecked
         End If
 
-        If settingsnum(2) = 1 Then
+        If advancednum(2) = 1 Then
             ca2.CheckState = CheckState.Checked
         Else
             ca2.CheckState = CheckState.Unchecked
         End If
 
-        If settingsnum(3) = 0 Then
+        If advancednum(3) = 0 Then
             ca3.CheckState = CheckState.Checked
         Else
             ca3.CheckState = CheckState.Unchecked
@@ -407,7 +407,7 @@ Partial Public Class Form1
         Else
             ca4.CheckState = CheckState.Unchecked
         End If
-        If settingsnum(7) = 1 Then
+        If advancednum(7) = 1 Then
             ca7.CheckState = CheckState.Checked
         Else
             ca7.CheckState = CheckState.Unchecked
@@ -417,7 +417,7 @@ Partial Public Class Form1
         Else
             ca8.CheckState = CheckState.Unchecked
         End If
-        If settingsnum(9) = 0 Then
+        If advancednum(9) = 0 Then
             ca9.CheckState = CheckState.Checked
         Else
             ca9.CheckState = CheckState.Unchecked
@@ -500,53 +500,53 @@ Partial Public Class Form1
         'advanced tab
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Policies\Microsoft\Internet Explorer\Control Panel", True)
-            strarr(1) = regkey.GetValue("AdvancedTab")
-            strarr(2) = regkey.GetValue("ConnectionsTab")
-            strarr(3) = regkey.GetValue("ContentTab")
-            strarr(4) = regkey.GetValue("GeneralTab")
-            strarr(5) = regkey.GetValue("PrivacyTab")
-            strarr(6) = regkey.GetValue("ProgramsTab")
-            strarr(7) = regkey.GetValue("SecurityTab")
+            tabnum(1) = regkey.GetValue("AdvancedTab")
+            tabnum(2) = regkey.GetValue("ConnectionsTab")
+            tabnum(3) = regkey.GetValue("ContentTab")
+            tabnum(4) = regkey.GetValue("GeneralTab")
+            tabnum(5) = regkey.GetValue("PrivacyTab")
+            tabnum(6) = regkey.GetValue("ProgramsTab")
+            tabnum(7) = regkey.GetValue("SecurityTab")
             ' Only 1 shows a tab; 0, a missing value or any other number gives "Hide", the same as
             ' the Catch default.
-            If strarr(1) = 1 Then
+            If tabnum(1) = 1 Then
                 adv.Text = "Show"
             Else
                 adv.Text = "Hide"
             End If
 
-            If strarr(2) = 1 Then
+            If tabnum(2) = 1 Then
                 con.Text = "Show"
             Else
                 con.Text = "Hide"
 
             End If
-            If strarr(3) = 1 Then
+            If tabnum(3) = 1 Then
                 cont.Text = "Show"
             Else
                 cont.Text = "Hide"
 
             End If
 
-            If strarr(4) = 1 Then
+            If tabnum(4) = 1 Then
                 gen.Text = "Show"
             Else
                 gen.Text = "Hide"
 
             End If
-            If strarr(5) = 1 Then
+            If tabnum(5) = 1 Then
                 pri.Text = "Show"
             Else
                 pri.Text = "Hide"
 
             End If
-            If strarr(6) = 1 Then
+            If tabnum(6) = 1 Then
                 pro.Text = "Show"
             Else
                 pro.Text = "Hide"
 
             End If
-            If strarr(7) = 1 Then
+            If tabnum(7) = 1 Then
                 sec.Text = "Show"
             Else
                 sec.Text = "Hide"
