@@ -136,6 +136,5 @@ Partial Class Form1
     Friend WithEvents PictureBox35 As System.Windows.Forms.PictureBox
 
     Private regkey As Microsoft.Win32.RegistryKey
-    Private path As String
 
 End Class

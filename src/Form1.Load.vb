@@ -14,7 +14,7 @@ Partial Public Class Form1
         ' An entry stays Nothing when its value is missing; Nothing compared to "no" is False, so
         ' the related box stays unticked.
         Dim strval(3), strval2(3) As String
-        Dim wintitle, dirpath As String
+        Dim wintitle As String
 
         'toolbar
         'disable dev tools
@@ -212,8 +212,7 @@ Partial Public Class Form1
         'Download directory
         Try
             regkey = Registry.CurrentUser.OpenSubKey("Software\Microsoft\Internet Explorer", True)
-            dirpath = regkey.GetValue("Download Directory", "Default")
-            DownDir.Text = dirpath
+            DownDir.Text = regkey.GetValue("Download Directory", "Default")
             regkey.Close()
         Catch ex As Exception
 

@@ -509,8 +509,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Browse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Browse.Click
         If FolderBrowserDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            path = FolderBrowserDialog1.SelectedPath
-            DownDir.Text = path
+            DownDir.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub
 
