@@ -483,7 +483,6 @@ Partial Public Class Form1
 
         Catch ex As Exception
             bm1.CheckState = CheckState.Unchecked
-            bm1.CheckState = CheckState.Unchecked
             bm2.CheckState = CheckState.Unchecked
             bm3.CheckState = CheckState.Unchecked
             bm4.CheckState = CheckState.Unchecked

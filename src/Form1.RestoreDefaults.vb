@@ -216,7 +216,6 @@ Partial Public Class Form1
 
         'clear check boxes
         bm1.CheckState = CheckState.Unchecked
-        bm1.CheckState = CheckState.Unchecked
         bm2.CheckState = CheckState.Unchecked
         bm3.CheckState = CheckState.Unchecked
         bm4.CheckState = CheckState.Unchecked

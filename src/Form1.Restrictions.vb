@@ -438,7 +438,6 @@ Partial Public Class Form1
         ' Unchecking every box makes the form match the zeros just written. A following Apply then
         ' keeps them at 0.
         bm1.CheckState = CheckState.Unchecked
-        bm1.CheckState = CheckState.Unchecked
         bm2.CheckState = CheckState.Unchecked
         bm3.CheckState = CheckState.Unchecked
         bm4.CheckState = CheckState.Unchecked
