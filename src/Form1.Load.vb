@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Dim x(n) gives indices 0 to n; index 0 is left unused so index k lines up with the
-        ' control numbered k. The arrays are Integer, so a stored value that is not numeric throws
+        ' control numbered k. These arrays are Integer, so a stored value that is not numeric throws
         ' InvalidCastException into that group's Catch.
         Dim toolbarnum(8), extnum(10), settingsnum(6), advancednum(11), restnum(8), tabnum(8), contnum(10) As Integer
         ' An entry stays Nothing when its value is missing; Nothing compared to "no" is False, so
